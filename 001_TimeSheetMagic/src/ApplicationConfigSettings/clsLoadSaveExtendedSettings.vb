@@ -9,21 +9,24 @@ Namespace ApplicationConfigSettings
         Private mFolder As String
 
         Public Sub New(ByVal appName As String, ByVal company As String)
-            mFolder = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\" & company & "\" & appName
+            mFolder = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), company, appName)
         End Sub
 
         Private Function FilePath(ByVal obj As ObjectReflection) As String
-            Return mFolder & "\" & obj.GetType.Name & ".xml"
+            Return IO.Path.Combine(mFolder, obj.GetType.Name & ".xml")
         End Function
 
         ''' <summary>
         ''' Fills obj from its file and returns it. A missing file leaves obj as it is.
         ''' </summary>
         Public Function READ_FILE(ByVal obj As ObjectReflection, ByVal flag As Boolean) As ObjectReflection
-            If Not IO.File.Exists(FilePath(obj)) Then Return obj
             Dim doc As New XmlDocument
             doc.XmlResolver = Nothing
-            doc.Load(FilePath(obj))
+            Try
+                doc.Load(FilePath(obj))
+            Catch ex As IO.IOException
+                Return obj
+            End Try
             For Each n As XmlNode In doc.DocumentElement
                 obj.SetValue(n.Name, n.InnerText)
             Next

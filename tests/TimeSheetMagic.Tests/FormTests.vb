@@ -1,0 +1,51 @@
+Imports TimeSheetMagic
+
+''' <summary>
+''' The forms that were missing, driven as a user drives them.
+''' </summary>
+Public Class FormTests
+    Public Sub New()
+        Fresh()
+    End Sub
+
+    <Fact>
+    Public Sub ClientIsAddedThenEdited()
+        Dim add As New frmClients(Nothing)
+        add.txtCompanyName.Text = "Globex"
+        add.txtCity.Text = "Springfield"
+        add.Show()
+        add.cmdApplyChanges.PerformClick()
+        Dim client As clsClients = New clsGetData().Clients()(1)
+        Assert.Equal("Springfield", client.City)
+
+        Dim edit As New frmClients(client)
+        Assert.Equal("Globex", edit.txtCompanyName.Text)
+        edit.txtCity.Text = "Shelbyville"
+        edit.chkActive.Checked = False
+        edit.Show()
+        edit.cmdApplyChanges.PerformClick()
+        Dim saved As clsClients = New clsGetData().getClient(client.ClientID)
+        Assert.Equal("Shelbyville", saved.City)
+        Assert.Equal("False", saved.Active)
+        Assert.Equal(0, New clsGetData().Clients().Count)
+    End Sub
+
+    <Fact>
+    Public Sub ExpenseFormReturnsANewExpense()
+        Dim form As New frmExpenses
+        Assert.Equal(4, form.lstExp.Items.Count)
+        form.lstExp.SelectedIndex = 1
+        form.txtExpDescription.Text = "Bus"
+        form.txtAmount.Text = "7.25"
+        form.Show()
+        form.cmdOk.PerformClick()
+        With form.RetunExpJob
+            Assert.Equal("2", .ExpId)
+            Assert.Equal("Travel", .ExpenseCode)
+            Assert.Equal("Bus", .Descripion)
+            Assert.Equal(7.25D, .Amount)
+            Assert.Equal("", .ExpJobId)
+        End With
+        Assert.Null(New frmExpenses().RetunExpJob)
+    End Sub
+End Class
