@@ -33,6 +33,8 @@ Public Class ReportAndUpdateTests
     <Fact>
     Public Sub UpdateCheckDownloadsANewerUpdaterAndFindsTheProgramCurrent()
         AddCompany()
+        App.DataLink.tsmUpdater_Version = "3.0"
+        App.DataLink.SaveME()
         File.WriteAllText(Path.Combine(mFolder, "catalogue.txt"), "TimeSheetUpdater,3.1,Timesheetupdater.exe" & vbLf & "Time Sheet Magic," & App.DataLink.system_version & ",TimeSheetMagic.exe")
         File.WriteAllText(Path.Combine(mFolder, "Timesheetupdater.exe"), "new updater")
         Dim port As Integer = FreePort()
