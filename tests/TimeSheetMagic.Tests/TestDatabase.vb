@@ -8,11 +8,27 @@ Imports TimeSheetMagic
 ''' the way the program's forms add them.
 ''' </summary>
 Module TestDatabase
+    Private mSettingsKept As Boolean
+
     Public Function App() As TimeSheetMagic.My.MyApplication
         Return TimeSheetMagic.My.MyProject.Application
     End Function
 
+    ''' <summary>
+    ''' The tests save settings to the machine's own setupfile.xml; it is put back as it was when
+    ''' they end.
+    ''' </summary>
+    Private Sub KeepSettings()
+        mSettingsKept = True
+        Dim settingsPath As String = App.DataLink.SetupPath
+        Dim saved() As Byte = If(File.Exists(settingsPath), File.ReadAllBytes(settingsPath), Nothing)
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                             If saved Is Nothing Then File.Delete(settingsPath) Else File.WriteAllBytes(settingsPath, saved)
+                                                         End Sub
+    End Sub
+
     Public Function Fresh() As String
+        If Not mSettingsKept Then KeepSettings()
         Dim folder As String = Path.Combine(Path.GetTempPath(), "tsm-test-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(folder)
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "tsdb.dat"), Path.Combine(folder, "tsdb.dat"))
