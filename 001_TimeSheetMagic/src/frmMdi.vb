@@ -82,6 +82,7 @@ Friend Class frmMdi
 
             Try
 
+                setFormWording()
                 ''''''''''''''
                 'CHECK FOR PRO USERS
                 If My.Application.isProEdition(My.Application.DataLink.CDKey) = False Then
@@ -101,7 +102,6 @@ Friend Class frmMdi
                     Me.UpdateLicenseNumberToolStripMenuItem.Enabled = False
                 End If
 
-                setFormWording()
                 asktoupdate(True)
 
             Catch ex As Exception

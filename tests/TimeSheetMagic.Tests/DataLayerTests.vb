@@ -88,10 +88,14 @@ Public Class DataLayerTests
     End Sub
 
     <Fact>
-    Public Sub FailedUpdateIsReportedAndRolledBack()
+    Public Sub FailedUpdateIsReportedAndAMissingDatabaseRefused()
         Dim result As String = App.DataLink.Datalayer.updatedt("INSERT INTO tblStatus VALUES (1, 'Again')")
         Assert.Contains("constraint", result.ToLower)
         Assert.Equal("Open", New clsGetData().Status()(1).status)
         Assert.Null(App.DataLink.Datalayer.fillDataTable("SELECT * FROM tblMissing"))
+        ' A database that isn't there fails the start's connection test, as with Jet.
+        App.DataLink.RefreshDatabase(IO.Path.Combine(IO.Path.GetTempPath(), "tsm-missing"))
+        Assert.False(App.DataLink.Datalayer.testDbConnection)
+        Assert.False(IO.File.Exists(App.DataLink.DB_FullPath))
     End Sub
 End Class
