@@ -9,6 +9,7 @@ Imports TimeSheetMagic
 ''' </summary>
 Module TestDatabase
     Private mSettingsKept As Boolean
+    Private mRoot As String = Path.Combine(Path.GetTempPath(), "tsm-tests-" & Guid.NewGuid.ToString("N"))
 
     Public Function App() As TimeSheetMagic.My.MyApplication
         Return TimeSheetMagic.My.MyProject.Application
@@ -16,7 +17,7 @@ Module TestDatabase
 
     ''' <summary>
     ''' The tests save settings to the machine's own setupfile.xml; it is put back as it was when
-    ''' they end.
+    ''' they end, and their databases are removed.
     ''' </summary>
     Private Sub KeepSettings()
         mSettingsKept = True
@@ -24,12 +25,13 @@ Module TestDatabase
         Dim saved() As Byte = If(File.Exists(settingsPath), File.ReadAllBytes(settingsPath), Nothing)
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
                                                              If saved Is Nothing Then File.Delete(settingsPath) Else File.WriteAllBytes(settingsPath, saved)
+                                                             Directory.Delete(mRoot, True)
                                                          End Sub
     End Sub
 
     Public Function Fresh() As String
         If Not mSettingsKept Then KeepSettings()
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "tsm-test-" & Guid.NewGuid.ToString("N"))
+        Dim folder As String = Path.Combine(mRoot, Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(folder)
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "tsdb.dat"), Path.Combine(folder, "tsdb.dat"))
         App.DataLink.RefreshDatabase(folder)
