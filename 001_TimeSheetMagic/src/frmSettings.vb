@@ -130,7 +130,7 @@ Public Class frmSettings
             If odFind.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' Only the folder is handed to RefreshDatabase; the file name tsdb.dat is cut from
                 ' the chosen path.
-                mDBPath = odFind.FileName.Replace("\tsdb.dat", "")
+                mDBPath = odFind.FileName.Replace(IO.Path.DirectorySeparatorChar & "tsdb.dat", "")
                 lblDBPath.Text = mDBPath
                 My.Application.DataLink.RefreshDatabase(mDBPath)
                 If mDb.Datalayer.testDbConnection() = True Then

@@ -271,7 +271,7 @@ Public Class frmSetup
             If c.ShowDialog() = DialogResult.OK Then
                 ' Only a file named tsdb.dat is reduced to its folder, so "C:\Data\tsdb.dat"
                 ' becomes "C:\Data". Any other name is passed on unchanged.
-                Dim s As String = c.FileName.Replace("\tsdb.dat", "")
+                Dim s As String = c.FileName.Replace(IO.Path.DirectorySeparatorChar & "tsdb.dat", "")
                 txtDatabasePath.Text = s
                 ' The in-memory database switches here before the test. SaveME below persists it
                 ' only if the user answers Yes.
@@ -408,7 +408,7 @@ Public Class frmSetup
             If c.ShowDialog() <> DialogResult.OK Then Exit Sub
             b = c.FileName
             ' The folder is what RefreshDatabase receives, while the copy uses the full file name.
-            b = b.Replace("\tsdb.dat", "")
+            b = b.Replace(IO.Path.DirectorySeparatorChar & "tsdb.dat", "")
 
             If Not b = "" Then
                 'write the new file to the new location
