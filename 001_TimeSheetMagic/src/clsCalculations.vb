@@ -6,7 +6,7 @@ Public Class clsCalculations
     Private mdb As clsDatalink = My.Application.DataLink
     Private sqlf As clsSQLFormatter = My.Application.SqlFormatter
     Private mJobs As Collection
-    Public mHourExp As Decimal
+    Private mHourExp As Decimal
 
     Public Sub New()
         mJobs = New Collection
