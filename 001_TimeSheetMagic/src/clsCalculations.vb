@@ -7,6 +7,7 @@ Public Class clsCalculations
     Private sqlf As clsSQLFormatter = My.Application.SqlFormatter
     Private mJobs As Collection
     Private mHourExp As Decimal
+    Private mTax As clsTax
 
     Public Sub New()
         mJobs = New Collection
@@ -63,14 +64,19 @@ Public Class clsCalculations
     End Function
 
     ''' <summary>
-    ''' The tax kept in tblTax, or a new disabled one when none is stored. Setting it stores it.
+    ''' The tax kept in tblTax, or a new disabled one when none is stored, read once so that what
+    ''' callers write into it (TaxNameInformation) stays with it. Setting it stores it.
     ''' </summary>
     Public Property Tax() As clsTax
         Get
-            For Each dr As DataRow In mdb.Datalayer.fillDataTable("SELECT * FROM tblTax").Rows
-                Return New clsTax(dr)
-            Next
-            Return New clsTax("", "Percentage", 0, False)
+            If mTax Is Nothing Then
+                mTax = New clsTax("", "Percentage", 0, False)
+                For Each dr As DataRow In mdb.Datalayer.fillDataTable("SELECT * FROM tblTax").Rows
+                    mTax = New clsTax(dr)
+                    Exit For
+                Next
+            End If
+            Return mTax
         End Get
         Set(ByVal value As clsTax)
             Dim ss As New DataAware.SqlGenerator(value)
@@ -82,6 +88,7 @@ Public Class clsCalculations
             End If
             Dim update As String = mdb.Datalayer.updatedt(sqlString)
             If update <> "" Then Throw New Exception(update)
+            mTax = value
         End Set
     End Property
 
