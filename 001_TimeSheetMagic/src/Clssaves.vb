@@ -4,7 +4,7 @@ Public Class clsCheckforUpdate
     
     Private getdata As New clsGetData
     Event NewUpdate(ByVal update As Boolean)
-    Private mDb As New clsDatalink
+    Private mDb As clsDatalink = My.Application.DataLink
     Private update As New tsmupdater.updates
     Private mProgram As tsmupdater.clsProgram
     Dim mWorker As System.ComponentModel.BackgroundWorker

@@ -170,7 +170,7 @@ Public Class clsGetData
                 For Each x As String In data
                     If ExportData_CSV = "" Then
                         ' Order matters here. Null becomes text first, then commas become periods,
-                        ' then CrLf pairs become spaces. This keeps each record on one line with a
+                        ' then line breaks become spaces. This keeps each record on one line with a
                         ' stable column count.
                         ExportData_CSV = stripNewLine(CheckCSV(.sCheckNull((dr(x)))))
                     ElseIf i = False Then
@@ -190,10 +190,10 @@ Public Class clsGetData
     End Function
 
     ''' <summary>
-    ''' Only the two-character CR LF pair is replaced. A lone CR or LF passes through unchanged.
+    ''' A CR LF pair, and a lone CR or LF, each become one space.
     ''' </summary>
     Private Function stripNewLine(s As String) As String
-        stripNewLine = s.Replace(vbCrLf, " ")
+        stripNewLine = s.Replace(vbCrLf, " ").Replace(vbCr, " ").Replace(vbLf, " ")
     End Function
 
 

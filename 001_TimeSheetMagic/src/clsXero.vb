@@ -137,8 +137,8 @@ Public Class clsXeroData
             sTemp &= asComma(client.ToString())
 
             sTemp &= asComma(client.EmailAddress)
-            ' Address lines are split on CR. Any LF left over is removed by asComma.
-            Dim addressArray() As String = client.Address.Split(ControlChars.Cr)
+            ' Address lines are split on CR LF, CR or LF.
+            Dim addressArray() As String = client.Address.Replace(vbCrLf, vbCr).Split(ControlChars.Cr, ControlChars.Lf)
             Select Case addressArray.Length
                 Case 1
                     sTemp &= asComma(addressArray(0))

@@ -56,7 +56,7 @@ Public Class CalculationTests
         Assert.StartsWith("ContactName,EmailAddress", lines(0))
         Assert.Equal(4, lines.Length)
         ' The job line holds the job's own charge, not its expense; commas are dropped.
-        Assert.StartsWith("Acme Inc,", lines(1))
+        Assert.StartsWith("Acme Inc,,1 Main St,Level 2,,,Town,", lines(1))
         Assert.Contains(",2026-01-02 00:00:00 ,2026-01-09 00:00:00 ,,,,Work,1,60.0,200,OUTPUT,", lines(1))
         Assert.Contains(",Parts,1,12.5,200,OUTPUT,", lines(2))
         Assert.Contains(",Work,1,60,200,OUTPUT,", lines(3))

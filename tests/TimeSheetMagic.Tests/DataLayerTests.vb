@@ -35,6 +35,21 @@ Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub DeletingAJobOrAProjectDeletesWhatBelongsToIt()
+        Dim project As clsProject = AddProject(AddClient("Acme"), "Roof")
+        Dim ann As clsEmployees = AddEmployee("Ann", 40D)
+        Dim update As New clsUpdateData
+        update.RemoveJob(AddJob(project, ann, #1/5/2026 9:00:00 AM#, 1, 40D, 12.5D))
+        ' The next job takes the deleted job's number, and none of its expenses.
+        Assert.Equal(0, New clsGetData().getExpenseJobs(AddJob(project, ann, #1/6/2026 9:00:00 AM#, 1, 40D).jobid).Count)
+
+        AddJob(project, ann, #1/7/2026 9:00:00 AM#, 1, 40D, 5D)
+        update.RemoveProject(project)
+        Assert.Equal(0, App.DataLink.Datalayer.fillDataTable("SELECT * FROM tblJobs").Rows.Count)
+        Assert.Equal(0, App.DataLink.Datalayer.fillDataTable("SELECT * FROM tblExpJob").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub JobQueriesFilterByDateAndSubstring()
         Dim client As clsClients = AddClient("Acme")
         Dim other As clsClients = AddClient("Other")

@@ -85,8 +85,10 @@ Public Class JobTests
         Dim data As New clsGetData
         Dim fields As New Collection
         fields.Add("CompanyName")
+        fields.Add("Address")
         fields.Add("City")
-        Assert.Equal("CompanyName, City" & vbCrLf & "Acme. Inc, Town" & vbCrLf, data.ExportData_CSV(fields, "tblClients"))
+        ' The address's lone LF (Mono's TextBox) becomes a space, so the record stays on one line.
+        Assert.Equal("CompanyName, Address, City" & vbCrLf & "Acme. Inc, 1 Main St Level 2, Town" & vbCrLf, data.ExportData_CSV(fields, "tblClients"))
 
         Dim jobFields As New Collection
         For Each item As String In data.JobItems

@@ -51,6 +51,8 @@ Public Class ReportAndUpdateTests
                 Dim downloaded As String = Path.Combine(Application.StartupPath, "Timesheetupdater.exe")
                 Assert.Equal("new updater", File.ReadAllText(downloaded))
                 File.Delete(downloaded)
+                ' The program's next save of its own settings keeps the new version.
+                App.DataLink.SaveME()
                 Assert.Equal("3.1", New clsLoadSettings().tsmUpdater_Version)
 
                 check.checkfornewversion()

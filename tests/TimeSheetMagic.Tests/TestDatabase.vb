@@ -16,16 +16,20 @@ Module TestDatabase
     End Function
 
     ''' <summary>
-    ''' The tests save settings to the machine's own setupfile.xml; it is put back as it was when
-    ''' they end, and their databases are removed.
+    ''' The tests save settings to the machine's own setupfile.xml and clsXeroObject.xml; each is
+    ''' put back as it was when they end, and their databases are removed.
     ''' </summary>
     Private Sub KeepSettings()
         mSettingsKept = True
-        Dim settingsPath As String = App.DataLink.SetupPath
+        KeepFile(App.DataLink.SetupPath)
+        KeepFile(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "obsaTia", "Time Sheet Magic", "clsXeroObject.xml"))
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Directory.Delete(mRoot, True)
+    End Sub
+
+    Private Sub KeepFile(ByVal settingsPath As String)
         Dim saved() As Byte = If(File.Exists(settingsPath), File.ReadAllBytes(settingsPath), Nothing)
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
                                                              If saved Is Nothing Then File.Delete(settingsPath) Else File.WriteAllBytes(settingsPath, saved)
-                                                             Directory.Delete(mRoot, True)
                                                          End Sub
     End Sub
 
@@ -48,7 +52,7 @@ Module TestDatabase
     End Sub
 
     Public Function AddClient(ByVal name As String) As clsClients
-        Dim c As New clsClients With {.ClientID = App.DataLink.randomNumber, .Companyname = name, .Address = "1 Main St", .City = "Town", .Active = "True"}
+        Dim c As New clsClients With {.ClientID = App.DataLink.randomNumber, .Companyname = name, .Address = "1 Main St" & vbLf & "Level 2", .City = "Town", .Active = "True"}
         Insert(c)
         Return c
     End Function
