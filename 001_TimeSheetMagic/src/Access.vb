@@ -31,6 +31,7 @@ Public Class Access
     End Sub
 
     Public Function connectionSettings(ByVal settings As String) As String
+        strError = ""
         Try
             Dim res As XmlDocument = New XmlDocument
             ' With no resolver, external DTDs and entities are not fetched while loading.

@@ -183,7 +183,7 @@ Imports System.Data.SqlClient
         mReferredby = sCheckNull(dr.Item("referredby"))
         mNotes = sCheckNull(dr.Item("notes"))
         mWebSite = sCheckNull(dr.Item("Website"))
-        mActive = CBool(sCheckNull(dr.Item("active")))
+        mActive = clsSQLFormatter.bCheckNull(dr.Item("active"))
     End Sub
 
     Public Overrides Function ToString() As String

@@ -154,8 +154,8 @@ Imports System.Data.SqlTypes
         Return mFirstname & " " & mLastName
     End Function
     Private Sub Data_ReadRow(ByVal dr As DataRow)
-        mActive = CBool(sCheckNull(dr.Item("Active")))
-        mBillingRate = CDec(sCheckNull(dr.Item("BillingRate")))
+        mActive = clsSQLFormatter.bCheckNull(dr.Item("Active"))
+        mBillingRate = clsSQLFormatter.decCheckNull(dr.Item("BillingRate"))
         mWorkPhone = sCheckNull(dr.Item("WorkPhone"))
         mHomePhone = sCheckNull(dr.Item("HomePhone"))
         mCountry = sCheckNull(dr.Item("Country"))

@@ -17,7 +17,7 @@ Imports System.Data.SqlClient
         mExpJobId = CStr(dr.Item("ExpJobId"))
         mExpId = CStr(dr.Item("ExpId"))
         mJobId = CStr(dr.Item("tblExpJob.JobID"))
-        mDescription = CStr(dr.Item("Description"))
+        mDescription = sCheckNull(dr.Item("Description"))
     End Sub
     Public Overrides Function ToString() As String
         Return mDescription

@@ -98,8 +98,9 @@ Public Class clsCheckforUpdate
                 Dim bytesCopied() As Byte
                 Dim newfileStream As System.IO.FileStream
                 Dim numBytesCopied As Integer
-                Dim newfileName As String = Application.StartupPath & "\" & renameApp(.filename)
-                Dim oldfileName As String = Application.StartupPath & "\" & .filename
+                ' Only the remote file's own name is used here, so the copy stays in this folder.
+                Dim newfileName As String = Application.StartupPath & "\" & renameApp(IO.Path.GetFileName(.filename))
+                Dim oldfileName As String = Application.StartupPath & "\" & IO.Path.GetFileName(.filename)
                 newfileStream = New System.IO.FileStream(newfileName, IO.FileMode.Create)
                 ReDim bytesCopied(999)
                 Dim prog As New clsProgress
@@ -110,6 +111,10 @@ Public Class clsCheckforUpdate
                 prog.max = theResponse.ContentLength
                 Do
                     If mWorker.CancellationPending = True Then
+                        ' A cancelled download closes both streams and leaves no partial file.
+                        responses.Close()
+                        newfileStream.Close()
+                        IO.File.Delete(newfileName)
                         Exit Sub
                     End If
                     numBytesCopied = responses.Read(bytesCopied, 0, 1000)

@@ -88,7 +88,7 @@
         mDescription = sCheckNull(dr.Item("Description"))
         mStartTime = dCheckNull(dr.Item("StartTime"))
         mFinishtime = dCheckNull(dr.Item("Finishtime"))
-        mRate = dr.Item("rate")
+        mRate = clsSQLFormatter.decCheckNull(dr.Item("rate"))
     End Sub
     ''' <summary>
     ''' Any exception on the primary name, such as the column being absent, falls back to the

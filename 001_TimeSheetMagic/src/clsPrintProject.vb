@@ -141,6 +141,7 @@ Public Class clsPrintProject
                         ' The bitmap is loaded only to test that the file opens. On failure the
                         ' image is hidden, but ImagePath is still set.
                         bm = New Bitmap(returnPrintImagePath(False))
+                        bm.Dispose()
                         .ImageHidden = False
                     Catch ex As Exception
                         MsgBox("Time Sheet Magic detected an error when loading your image" & vbNewLine & "Try reloading the image, click 'Edit' then 'Settings' then 'customize you chargeout sheet'" & vbNewLine & "Error message: " & ex.Message)

@@ -157,7 +157,7 @@
             mProjectName = .sCheckNull(dr.Item("projectname"))
             mMyCompanyId = .sCheckNull(dr.Item("mycompanyid"))
             mOpenDate = .dateCheckNull(dr.Item("opendate"))
-            mClosedDate = .sCheckNull(dr.Item("closeddate"))
+            mClosedDate = .dateCheckNull(dr.Item("closeddate"))
             mProjectStatusID = .sCheckNull(dr.Item("ProjectStatus"))
             mProjectReferenceNumber = .iCheckNull(dr.Item("ProjectReference"))
             mProjectNotes = .sCheckNull(dr.Item("ProjectNotes"))

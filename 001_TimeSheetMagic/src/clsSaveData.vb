@@ -11,6 +11,7 @@ Public Class clsSaveData
             FileClose(1)
 
         Catch ex As Exception
+            FileClose(1)
             ' Callers receive the original message with ": Save error" appended.
             Throw New System.Exception(ex.Message + ": Save error")
         End Try

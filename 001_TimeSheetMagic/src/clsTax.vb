@@ -25,6 +25,7 @@
         mTaxName = taxname
         mTaxType = taxtype
         mTaxValue = taxvalue
+        mTaxEnabled = Enabled
     End Sub
 
     ''' <summary>

@@ -184,6 +184,7 @@ Public Class clsUpdateData
                 Dim sqlString As String = ss.AsInsertSQL(mycompany)
                 Dim update As String = mDb.Datalayer.updatedt(sqlString)
                 If update <> "" Then Throw New Exception(update)
+                Return mycompany
             End With
         Catch ex As Exception
             Throw New Exception(ex.Message)

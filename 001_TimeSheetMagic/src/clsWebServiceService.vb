@@ -341,8 +341,9 @@ Public Class clsLoadSettings
             ' Joining a folder that already ends in "\" doubles the separator.
             returnval = DB_Location & "\tsdb.dat"
             ' For example, "C:\App\" gives "C:\App\\tsdb.dat", and the replace turns it into
-            ' "C:\App\tsdb.dat".
-            returnval = returnval.Replace("\\", "\")
+            ' "C:\App\tsdb.dat". The first character is kept out of the replace, so a share's
+            ' leading "\\" stays.
+            returnval = Left(returnval, 1) & returnval.Substring(1).Replace("\\", "\")
             Return returnval
         End Get
     End Property
@@ -694,9 +695,7 @@ Public Class clsSaveLoadXMl
             ' This walks the children of the document's first node. The saver writes a
             ' TimeSheetSettings root holding one TimeSheet element.
             For Each n As XmlNode In mDoc.FirstChild
-                ' The collection is recreated for each child, so only the last child's settings
-                ' remain.
-                mCol = New customObjectsCollection
+                ' Every child adds its settings to the one collection.
                 For Each i As XmlNode In n
                     Dim m As String = i.InnerXml
                     Dim z As New xmlItem

@@ -155,11 +155,12 @@ Public Class clsXeroData
                     sTemp &= asComma(addressArray(1))
                     sTemp &= asComma(addressArray(2))
                     sTemp &= asComma("")
-                Case 4
+                Case Else
+                    ' Xero takes four address lines, so any lines after the third share the fourth.
                     sTemp &= asComma(addressArray(0))
                     sTemp &= asComma(addressArray(1))
                     sTemp &= asComma(addressArray(2))
-                    sTemp &= asComma(addressArray(3))
+                    sTemp &= asComma(Trim(String.Join(" ", addressArray, 3, addressArray.Length - 3)))
             End Select
             sTemp &= asComma(client.City)
             sTemp &= asComma(client.StateorProvince)

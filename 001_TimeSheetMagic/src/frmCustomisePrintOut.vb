@@ -39,7 +39,7 @@ Public Class frmCustomisePrintOut
                 m_pseudoBitmap.Save(path, Imaging.ImageFormat.Png)
                 mDb.SaveME()
                 MsgBox("Image Loaded", vbInformation + vbOKOnly, "Image")
-                m_pseudoBitmap = Nothing
+                m_pseudoBitmap.Dispose()
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -133,7 +133,7 @@ Public Class frmCustomisePrintOut
                         txtPercentage.Text = 0
                     End If
                     ' Non-numeric text makes CDec throw here. The mDb settings above are already
-                    ' assigned but not yet saved, and the rethrow below keeps only the message.
+                    ' assigned but not yet saved; the message is shown and the form stays open.
                     .TaxValue = CDec(txtPercentage.Text)
                     .TaxEnabled = True
                     .TaxNumber = txtTaxNumber.Text
@@ -149,7 +149,7 @@ Public Class frmCustomisePrintOut
 
             Me.Close()
         Catch ex As Exception
-            Throw New Exception(ex.Message)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -210,8 +210,9 @@ Public Class frmCustomize
                 Me.Cursor = Cursors.WaitCursor
                 For Each j As clsJob In mJobCol
                     ' Every job is saved, not only the selected ones. If one update throws, the
-                    ' earlier ones stay saved, the form stays open and HasChanges stays False.
+                    ' earlier ones stay saved, the form stays open and HasChanges is already True.
                     mud.UpdateJob(j)
+                    HasChanges = True
                 Next
                 Me.Cursor = Cursors.Default
                 ' The caller reads HasChanges after the form closes to learn that jobs were

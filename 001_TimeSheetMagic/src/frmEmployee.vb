@@ -91,10 +91,10 @@ Public Class frmEmployee
         Catch ex As Exception
 
             MsgBox(ex.Message)
-
+            Exit Sub
         End Try
 
-        ' The form closes after either outcome; on failure the error message is shown first.
+        ' The form closes only after a save; on failure the error is shown and the entries stay.
         Me.Close()
 
 

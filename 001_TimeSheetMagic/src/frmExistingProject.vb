@@ -476,6 +476,11 @@ Public Class frmExistingProject
     ''' "status" rebuilds the combo and the context menu from fresh data; "senttoprinter" reloads
     ''' the list so the Printed or Sent column is current.
     ''' </summary>
+    Private Sub frmExistingProject_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        ' A closed form no longer listens to the shared IE event.
+        UpdateForm_IE_Changed = Nothing
+    End Sub
+
     Private Sub UpdateForm_IE_Changed_IE_Changed(ByVal keyID As String) Handles UpdateForm_IE_Changed.IE_Changed
         Try
             Select Case keyID
@@ -500,6 +505,7 @@ Public Class frmExistingProject
             Dim frm As New frmSelectClient
             frm.ShowDialog()
             Dim selClient As clsClients = frm.RETURNclient
+            frm.Dispose()
             If selClient Is Nothing Then Exit Sub
 
             Dim answer As MsgBoxResult = MsgBox("Are you sure you would like to assign this project to " & selClient.Companyname & " ?", MsgBoxStyle.OkCancel, "Are you sure?")

@@ -110,11 +110,11 @@ Public Class frmJob
             ' The start moment takes its date from dtpSTime and its time of day from txtsTime,
             ' joined as text and parsed back with the current culture. For example, "08:30" on the
             ' picker's day gives that day at 8:30 AM.
-            mStartDateTime = CType(Format(dtpSTime.Value, "dd-MMM-yyyy") & " " & Format(mTime, "hh:mm:ss tt"), Date)
+            mStartDateTime = CType(Format(dtpSTime.Value, "dd-MMM-yyyy") & " " & Format(mTime, "HH:mm:ss"), Date)
             mTime = CType(txtftime.Text, Date) 'Compile the finish time
             ' The finish date comes from dPickerFtime, not from dtJobDate, so a job can finish on
             ' a later day than it starts.
-            mFinishDateTime = CType(Format(dPickerFtime.Value, "dd-MMM-yyyy") & " " & Format(mTime, "hh:mm:ss tt"), Date)
+            mFinishDateTime = CType(Format(dPickerFtime.Value, "dd-MMM-yyyy") & " " & Format(mTime, "HH:mm:ss"), Date)
             With calc
                 mNumberOfHours = .calcHours(mStartDateTime, mFinishDateTime)        'Calculate the number of hours and assign to the public field
                 ' Decimal.Round uses banker's rounding by default, so 7.125 becomes 7.12 and 7.135
@@ -284,6 +284,9 @@ Public Class frmJob
                     Throw New Exception(result)
                 End If
             End With
+            ' The job is written, so an Apply again after a failed expense updates it.
+            mJob = myJb
+            EditMode = True
 
             'Now write out the expenses to the database
             For Each item As ListViewItem In lstvwExp.Items
@@ -305,8 +308,8 @@ Public Class frmJob
                 End With
             Next
         Catch ex As Exception
-            ' The error is shown here and not passed on to cmdApplyChanges_Click.
-            MsgBox(ex.Message)
+            ' The error is passed on to cmdApplyChanges_Click, which shows it and keeps the form open.
+            Throw New Exception(ex.Message)
         End Try
 
     End Sub
@@ -489,6 +492,11 @@ Public Class frmJob
                 Me.dPickerFtime.Value = .mFinishDate
             End If
         End With
+    End Sub
+
+    Private Sub frmJob_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        ' A closed form no longer listens to the shared IE event.
+        UpdateForm_IE_Changed = Nothing
     End Sub
 
     Private Sub UpdateForm_IE_Changed_IE_Changed(ByVal keyID As String) Handles UpdateForm_IE_Changed.IE_Changed

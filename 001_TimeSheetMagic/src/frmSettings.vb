@@ -132,6 +132,8 @@ Public Class frmSettings
                 ' the chosen path.
                 mDBPath = odFind.FileName.Replace(IO.Path.DirectorySeparatorChar & "tsdb.dat", "")
                 lblDBPath.Text = mDBPath
+                ' The link goes back to this folder when the test fails or the user answers No.
+                Dim oldLocation As String = mDb.DB_Location
                 My.Application.DataLink.RefreshDatabase(mDBPath)
                 If mDb.Datalayer.testDbConnection() = True Then
                     MsgBox("Database Connection Success", MsgBoxStyle.Information, "Success")
@@ -143,9 +145,14 @@ Public Class frmSettings
                             Dim mVersionCompatibility As New clsVersionCompatibility
                             mVersionCompatibility.CheckBackwardsCompatibility()
                             loaddata()
+                        Case Else
+                            My.Application.DataLink.RefreshDatabase(oldLocation)
+                            lblDBPath.Text = mDb.DB_FullPath
                     End Select
                 Else
                     MsgBox("Database Connection Failed", MsgBoxStyle.Critical, "Failed")
+                    My.Application.DataLink.RefreshDatabase(oldLocation)
+                    lblDBPath.Text = mDb.DB_FullPath
                 End If
 
 

@@ -274,17 +274,23 @@ Public Class frmSetup
                 Dim s As String = c.FileName.Replace(IO.Path.DirectorySeparatorChar & "tsdb.dat", "")
                 txtDatabasePath.Text = s
                 ' The in-memory database switches here before the test. SaveME below persists it
-                ' only if the user answers Yes.
+                ' only if the user answers Yes; otherwise the link goes back to the old folder.
+                Dim oldLocation As String = mdb.DB_Location
                 My.Application.DataLink.RefreshDatabase(s)
                 If mdb.Datalayer.testDbConnection Then
                     MsgBox("Database Connection Success", MsgBoxStyle.Information, "Success")
                     Dim l As MsgBoxResult = MsgBox("Would you like to use this connection?", MsgBoxStyle.YesNo, "Use Connection")
                     If l = MsgBoxResult.Yes Then
                         mdb.SaveME()
+                    Else
+                        My.Application.DataLink.RefreshDatabase(oldLocation)
+                        txtDatabasePath.Text = mdb.DB_FullPath
                     End If
 
                 Else
                     MsgBox("Database Connection Failed", MsgBoxStyle.Critical, "Failed")
+                    My.Application.DataLink.RefreshDatabase(oldLocation)
+                    txtDatabasePath.Text = mdb.DB_FullPath
                 End If
 
             End If
@@ -353,7 +359,7 @@ Public Class frmSetup
                 bmp.Save(sLogoWritePath, System.Drawing.Imaging.ImageFormat.Png)
                 mdb.SaveME()
                 MsgBox("Image Loaded", MsgBoxStyle.Information, "Image")
-                bmp = Nothing
+                bmp.Dispose()
             End If
 
         Catch ex As Exception

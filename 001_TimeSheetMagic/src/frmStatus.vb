@@ -42,7 +42,7 @@ Public Class frmStatus
             myinput = InputBox("Please enter new status name", "New Status", thisstatus.status)
 
             'Make sure there is a name
-            If myinput = "" Then
+            If Trim(myinput) = "" Then
                 Exit Sub
             End If
 

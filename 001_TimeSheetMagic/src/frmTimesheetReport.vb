@@ -103,6 +103,7 @@ Public Class frmTimesheetReport
         Dim pageImage As New Metafile(m_streams(m_currentPageIndex))
         ' Adjust rectangular area with printer margins.
         ev.Graphics.DrawImage(pageImage, ev.PageBounds)
+        pageImage.Dispose()
         m_currentPageIndex = m_currentPageIndex + 1
         ev.HasMorePages = (m_currentPageIndex < m_streams.Count)
     End Sub
@@ -132,6 +133,7 @@ Public Class frmTimesheetReport
             Next stream
             m_streams = Nothing
         End If
+        MyBase.Dispose()
     End Sub
 
     Public Sub PrintNoPreview(ByVal printerName As String)

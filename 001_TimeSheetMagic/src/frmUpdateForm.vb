@@ -17,14 +17,15 @@ Public Class frmUpdateForm
     End Sub
 
     ''' <summary>
-    ''' Each 80 ms tick adds 0.05. Starting from 0.05, the running value reaches 1 after 19 ticks
-    ''' and the timer stops.
+    ''' Each 80 ms tick adds 0.05. Starting from 0.05, the running value reaches 1 after 19 ticks;
+    ''' that tick makes the form opaque and stops the timer.
     ''' </summary>
     Private Sub ticker_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ticker.Tick
         mOpt = mOpt + 0.05
         If mOpt < 1 Then
             Me.Opacity = mOpt
         Else
+            Me.Opacity = 1
             ticker.Enabled = False
         End If
     End Sub

@@ -114,7 +114,8 @@ Public Class frmXeroExport
                 Next
                 Dim strData As String = xeroInfo.importSelectedProjects(projectCollection)
                 Me.Cursor = Cursors.Default
-                SaveTextToFile(strData, ofd.FileName)
+                Dim saveError As String = ""
+                If Not SaveTextToFile(strData, ofd.FileName, saveError) Then Throw New Exception(saveError)
                 MsgBox("File has been saved!", MsgBoxStyle.Information, "File Saved")
 
             End If
@@ -142,12 +143,13 @@ Public Class frmXeroExport
             Return strContents
         Catch Ex As Exception
             ErrInfo = Ex.Message
+            If objReader IsNot Nothing Then objReader.Close()
         End Try
     End Function
 
     Public Function SaveTextToFile(ByVal strData As String, _
   ByVal FullPath As String, _
-  Optional ByVal ErrInfo As String = "") As Boolean
+  Optional ByRef ErrInfo As String = "") As Boolean
         Dim bAns As Boolean = False
         Dim objReader As IO.StreamWriter
         Try

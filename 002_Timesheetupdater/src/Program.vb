@@ -19,7 +19,7 @@ Module Program
                 Dim info As TimeSheetMagic.tsmupdater.clsUpdateInfo = update.updateInformation(program)
                 update.WriteToLog(program)
                 Dim web As New System.Net.WebClient
-                web.DownloadFile(info.UpdatePath & "/" & info.filename, AppDomain.CurrentDomain.BaseDirectory & info.filename)
+                web.DownloadFile(info.UpdatePath & "/" & info.filename, AppDomain.CurrentDomain.BaseDirectory & IO.Path.GetFileName(info.filename))
                 settings.system_version = info.NewVersion
                 settings.lastSaved = Format(Now, "dd-MMM-yyyy")
                 Dim w As New clsSaveLoadXMl.clsWriteXmlSettings(settings)

@@ -26,9 +26,8 @@ Public Class clsSaveLoadXMl
             ' FirstChild is the document's first node, so if the file starts with an XML
             ' declaration the result is empty.
             For Each el As Xml.XmlNode In mDoc.FirstChild
-                ' The collection is recreated for each child, so only the last element under the
-                ' first node supplies the returned names and values.
-                mCol = New customObjectsCollection
+                ' Every element under the first node adds its names and values to the one
+                ' collection.
                 For Each n As Xml.XmlNode In el
                     Dim s As String = n.InnerXml
                     Dim s1 As New xmlItem
@@ -78,6 +77,7 @@ Public Class clsSaveLoadXMl
                 CheckFolderExists(mSettings.SetupFolder, True)
 
                 mDoc.Save(mSettings.SetupPath)
+                Return True
             Catch ex As Exception
                 Throw New Exception(ex.Message)
             End Try

@@ -60,6 +60,18 @@ Public Class CalculationTests
         Assert.Contains(",2026-01-02 00:00:00 ,2026-01-09 00:00:00 ,,,,Work,1,60.0,200,OUTPUT,", lines(1))
         Assert.Contains(",Parts,1,12.5,200,OUTPUT,", lines(2))
         Assert.Contains(",Work,1,60,200,OUTPUT,", lines(3))
+
+        ' An address of more lines than Xero's four keeps the later columns in place.
+        Dim client As clsClients = New clsGetData().getClient(mProject.CompanyId)
+        client.Address = "1 Main St" & vbCrLf & "Level 2" & vbCrLf & "Block B" & vbCrLf & "Wing C" & vbCrLf & "Door 4"
+        Run(New DataAware.SqlGenerator(client).AsUpdateSQL(client))
+        csv = New clsXeroData("200", "GST/VAT on sales", True, "7 days from invoice").importSelectedProjects(projects)
+        Assert.StartsWith("Acme Inc,,1 Main St,Level 2,Block B,Wing C Door 4,Town,", csv.Split({vbNewLine}, StringSplitOptions.None)(1))
+
+        ' A file that can't be written is reported, not taken as saved.
+        Dim saveError As String = ""
+        Assert.False(New frmXeroExport(projects).SaveTextToFile(csv, IO.Path.Combine(IO.Path.GetTempPath(), "tsm-missing", "export.csv"), saveError))
+        Assert.NotEqual("", saveError)
     End Sub
 
     <Fact>

@@ -32,6 +32,28 @@ Public Class DataLayerTests
         Assert.Equal(12.5D, expense.Amount)
         Assert.Equal("Materials", expense.ExpenseCode)
         Assert.Equal(60D, project.getValueOfJobs)
+        ' A generator writes the same insert however often it is asked.
+        Dim generator As New DataAware.SqlGenerator(employee)
+        Assert.Equal(generator.AsInsertSQL(employee), generator.AsInsertSQL(employee))
+    End Sub
+
+    <Fact>
+    Public Sub RowsWithEmptyColumnsStillLoad()
+        Dim client As clsClients = AddClient("Acme")
+        Dim project As clsProject = AddProject(client, "Roof")
+        AddJob(project, AddEmployee("Ann", 40D), #1/5/2026 9:00:00 AM#, 1, 40D, 12.5D)
+        Run("UPDATE tblClients SET Active = NULL")
+        Run("UPDATE tblEmployees SET Active = NULL, BillingRate = NULL")
+        Run("UPDATE tblProjects SET ClosedDate = NULL")
+        Run("UPDATE tblJobs SET Rate = NULL")
+        Run("UPDATE tblExpJob SET Description = NULL")
+        Dim data As New clsGetData
+        Assert.Equal("False", data.getClient(client.ClientID).Active)
+        Assert.Equal(0D, data.Employees(True)(1).BillingRate)
+        Assert.Equal("Roof", data.getAllProjects("1")(1).ProjectName)
+        Dim job As clsJob = data.FindJobProjects(project).Cast(Of clsJob).Single()
+        Assert.Equal(0D, job.Rate)
+        Assert.Equal("", data.getExpenseJobs(job.jobid)(1).Descripion)
     End Sub
 
     <Fact>
@@ -85,6 +107,8 @@ Public Class DataLayerTests
         Assert.True(read.DontCheckForUpdate)
         Assert.Equal(#3/4/2026#, read.setupdate)
         Assert.Equal(link.DB_FullPath, read.DB_FullPath)
+        read.DB_Location = "\\server\share\"
+        Assert.Equal("\\server\share\tsdb.dat", read.DB_FullPath)
     End Sub
 
     <Fact>

@@ -31,6 +31,43 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Public Sub EmployeeFormStaysOpenUntilTheEmployeeIsSaved()
+        Dim form As New frmEmployee(Nothing)
+        form.txtFirstname.Text = "Ann"
+        form.txtBillingRate.Text = "forty"
+        form.Show()
+        Dismissing(Sub() form.cmdApplyChanges.PerformClick())
+        Assert.False(form.IsDisposed)
+        Assert.Equal(0, New clsGetData().Employees().Count)
+        form.txtBillingRate.Text = "40"
+        Dismissing(Sub() form.cmdApplyChanges.PerformClick())
+        Assert.True(form.IsDisposed)
+        Assert.Equal(40D, New clsGetData().Employees()(1).BillingRate)
+    End Sub
+
+    <Fact>
+    Public Sub JobFormSavesAnAfternoonJobWhereTheCultureWritesNoAmOrPm()
+        Dim project As clsProject = AddProject(AddClient("Acme"), "Roof")
+        AddEmployee("Ann", 40D)
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("tn-ZA")
+        Try
+            Dim form As New frmJob(project)
+            form.Show()
+            form.txtsTime.Text = "13:00"
+            form.txtftime.Text = "15:30"
+            form.cmdApplyChanges.PerformClick()
+            Assert.True(form.ApplyClicked)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Dim job As clsJob = New clsGetData().FindJobProjects(project).Cast(Of clsJob).Single()
+        Assert.Equal(New TimeSpan(13, 0, 0), job.startTime.TimeOfDay)
+        Assert.Equal(New TimeSpan(15, 30, 0), job.FinishTime.TimeOfDay)
+        Assert.Equal(100D, project.getValueOfJobs)
+    End Sub
+
+    <Fact>
     Public Sub ExpenseFormReturnsANewExpense()
         Dim form As New frmExpenses
         Assert.Equal(4, form.lstExp.Items.Count)

@@ -42,6 +42,21 @@ Module TestDatabase
         Return folder
     End Function
 
+    ''' <summary>
+    ''' Runs the action, closing each message box that it shows as its OK button would.
+    ''' </summary>
+    Public Sub Dismissing(ByVal action As Action)
+        Dim timer As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToList
+                                       If f.GetType.Name = "MessageBoxForm" Then f.Close()
+                                   Next
+                               End Sub
+        timer.Start()
+        action()
+        timer.Dispose()
+    End Sub
+
     Public Sub Run(ByVal sql As String)
         Dim result As String = App.DataLink.Datalayer.updatedt(sql)
         If result <> "" Then Throw New Exception(result)

@@ -53,16 +53,17 @@ Public Class SqlGenerator
         s.Append(String.Format("INSERT INTO {0}{1} ", mTableName, NL))
         s.Append("(")
 
-        ' Keys join the same list that both loops below walk, so column names and values come out
-        ' in matching order.
-        For Each i As Object In mKeyCols
-            mValueCols.Add(CType(i, DataProperty))
+        ' The insertable keys join a copy of the value columns that both loops below walk, so
+        ' column names and values come out in matching order and mValueCols stays as built.
+        Dim cols As New List(Of DataProperty)(mValueCols)
+        For Each i As DataKeyProperty In mKeyCols
+            If i.IsInsertable Then cols.Add(i)
         Next
 
         ' typingList is True only before the first item, so ", " goes between entries and never
         ' before the first.
         Dim typingList As Boolean = True
-        For Each dp As DataProperty In mValueCols
+        For Each dp As DataProperty In cols
             If Not typingList Then
                 s.Append(", ")
             End If
@@ -76,7 +77,7 @@ Public Class SqlGenerator
 
         typingList = True
         s.Append("(")
-        For Each dp As DataProperty In mValueCols
+        For Each dp As DataProperty In cols
             If Not typingList Then
                 s.Append(", ")
             End If

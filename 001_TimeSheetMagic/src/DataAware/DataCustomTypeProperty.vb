@@ -17,8 +17,9 @@ Public Class DataCustomTypeProperty
     ''' Reads the inner property by name, case-insensitively, whether it is public or not.
     ''' </summary>
     Public Overrides Function GetValue(ByVal o As Object) As Object
-        ' A null sub-object makes the next line throw NullReferenceException.
+        ' A null sub-object gives Nothing, which is written as NULL.
         Dim subObject As Object = MyBase.GetValue(o)
+        If subObject Is Nothing Then Return Nothing
 
         Dim t As Type = subObject.GetType()
         Dim info As System.Reflection.PropertyInfo
