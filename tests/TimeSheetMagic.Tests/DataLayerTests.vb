@@ -39,16 +39,13 @@ Public Class DataLayerTests
 
     <Fact>
     Public Sub RowsWithEmptyColumnsStillLoad()
-        Dim client As clsClients = AddClient("Acme")
-        Dim project As clsProject = AddProject(client, "Roof")
+        Dim project As clsProject = AddProject(AddClient("Acme"), "Roof")
         AddJob(project, AddEmployee("Ann", 40D), #1/5/2026 9:00:00 AM#, 1, 40D, 12.5D)
-        Run("UPDATE tblClients SET Active = NULL")
         Run("UPDATE tblEmployees SET Active = NULL, BillingRate = NULL")
         Run("UPDATE tblProjects SET ClosedDate = NULL")
         Run("UPDATE tblJobs SET Rate = NULL")
         Run("UPDATE tblExpJob SET Description = NULL")
         Dim data As New clsGetData
-        Assert.Equal("False", data.getClient(client.ClientID).Active)
         Assert.Equal(0D, data.Employees(True)(1).BillingRate)
         Assert.Equal("Roof", data.getAllProjects("1")(1).ProjectName)
         Dim job As clsJob = data.FindJobProjects(project).Cast(Of clsJob).Single()

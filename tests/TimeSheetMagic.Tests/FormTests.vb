@@ -68,6 +68,18 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Public Sub EmployeeWorkReportListsJobsIn24HourTime()
+        AddJob(AddProject(AddClient("Acme"), "Roof"), AddEmployee("Ann", 40D), Today.AddHours(13), 2.5, 40D)
+        Dim form As New frmEmployeeWork
+        form.Show()
+        form.cmdGetData.PerformClick()
+        With form.lstvwJobs.Items(0).SubItems
+            Assert.Equal({"13:00:00", "15:30:00", "2.5"}, {.Item(7).Text, .Item(8).Text, .Item(9).Text})
+        End With
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub ExpenseFormReturnsANewExpense()
         Dim form As New frmExpenses
         Assert.Equal(4, form.lstExp.Items.Count)
