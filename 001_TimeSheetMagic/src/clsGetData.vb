@@ -61,7 +61,6 @@ Public Class clsGetData
     ''' Runs the full job query just to list its column names, in select-clause order.
     ''' </summary>
     Public Function JobItems() As Collection
-        Dim sqlf As clsSQLFormatter = msqlf
         JobItems = New Collection
         Dim sql As String = JobDataSqlSelectClause() & JobDataSQLFromClause()
 
@@ -77,7 +76,6 @@ Public Class clsGetData
     ''' </summary>
     Public Function GetJobData(ByVal sDate As Date, ByVal eDate As Date, ByVal clientId As String, ByVal AccountId As String) As Collection
         GetJobData = New Collection
-        Dim sqlf As clsSQLFormatter = msqlf
         Dim sql As String = JobDataSqlSelectClause() & JobDataSQLFromClause() & JobDataSQLWhereClause(sDate, eDate, clientId, AccountId)
 
 
@@ -93,7 +91,6 @@ Public Class clsGetData
     End Function
 
     Public Function ClientItems() As Collection
-        Dim sqlf As clsSQLFormatter = msqlf
         Dim sql As String = "SELECT tblClients.CompanyName, tblClients.Address"
         sql &= ", tblClients.City, tblClients.StateOrProvince, tblClients.PostalCode, tblClients.Country, tblClients.ContactFirstName, tblClients.ContactLastName, tblClients.ContactTitle, tblClients.PhoneNumber, tblClients.EmailAddress, tblClients.FaxNumber, tblClients.WebSite, tblClients.Notes, tblClients.Active"
         sql &= " FROM tblClients"
@@ -198,7 +195,6 @@ Public Class clsGetData
 
 
     Public Function GetExpenses() As Collection
-        Dim sqlf As clsSQLFormatter = msqlf
         Dim sql As String = "SELECT * from tblExpenseCodes"
         GetExpenses = New Collection
         For Each dr As DataRow In mDb.Datalayer.fillDataTable(sql).Rows
@@ -211,11 +207,9 @@ Public Class clsGetData
     ''' Only the first row is used. Returns Nothing when tblMyCompany is empty.
     ''' </summary>
     Public Function getMYCompany() As clsMyCompany
-        Dim sqlf As clsSQLFormatter = msqlf
         Dim sql As String = "SELECT * from tblMyCompany"
         For Each dr As DataRow In mDb.Datalayer.fillDataTable(sql).Rows
-            Dim mycohold As New clsMyCompany(dr)
-            Return mycohold
+            Return New clsMyCompany(dr)
         Next
         Return Nothing
     End Function
@@ -257,7 +251,6 @@ Public Class clsGetData
     End Function
 
     Public Function getProjects() As Collection
-        Dim sqlf As clsSQLFormatter = msqlf
         Dim sql As String = "SELECT * from tblProjects"
         getProjects = New Collection
         For Each dr As DataRow In mDb.Datalayer.fillDataTable(sql).Rows
@@ -307,8 +300,7 @@ Public Class clsGetData
         Dim sqlf As clsSQLFormatter = msqlf
         Dim sql As String = "SELECT * from tbljobs where Jobid = " & sqlf.objFormat(jobId)
         For Each dr As DataRow In mDb.Datalayer.fillDataTable(sql).Rows
-            Dim mjob As New clsJob(dr)
-            Return mjob
+            Return New clsJob(dr)
         Next
         Return Nothing
     End Function
@@ -340,8 +332,7 @@ Public Class clsGetData
         Dim sqlf As clsSQLFormatter = msqlf
         Dim sql As String = "SELECT * from tblClients where Clientid = " & sqlf.objFormat(ClientId)
         For Each dr As DataRow In mDb.Datalayer.fillDataTable(sql).Rows
-            Dim mclient As New clsClients(dr)
-            Return mclient
+            Return New clsClients(dr)
         Next
         Return Nothing
     End Function
@@ -458,8 +449,7 @@ Public Class clsGetData
         Dim sqlf As clsSQLFormatter = msqlf
         Dim sql As String = "SELECT  * from tblEmployees where Employeeid = " & sqlf.objFormat(EmployeeId)
         For Each dr As DataRow In mDb.Datalayer.fillDataTable(sql).Rows
-            Dim myEmp As New clsEmployees(dr)
-            Return myEmp
+            Return New clsEmployees(dr)
         Next
         Return Nothing
     End Function

@@ -250,7 +250,6 @@ Public Class clsUpdateData
     Public Sub addExpJob(ByVal ExpCodeId As String, ByVal expjob As clsExpJob)
         Dim msg As String
         With msqlf
-            Dim gtdata As New clsGetData
             Dim ss As New DataAware.SqlGenerator(expjob)
             Dim sqlString As String = ss.AsInsertSQL(expjob)
             msg = mDb.Datalayer.updatedt(sqlString)
@@ -274,7 +273,6 @@ Public Class clsUpdateData
                 ref.RefId = dt.Rows(0).Item("RefId")
                 sqlstring = ss.AsUpdateSQL(ref)
             Else
-                Dim gtdata As New clsGetData
                 ref.RefId = mDb.randomNumber
                 sqlstring = ss.AsInsertSQL(ref)
             End If

@@ -385,12 +385,10 @@ Public Class clsLoadSettings
 
     Private Shared mDatabaseType As String = "Access"
     Public Function SetupPath() As String
-        Dim strReturn As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\obsatia\Time Sheet Magic\" & "setupfile.xml"
-        Return strReturn
+        Return Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\obsatia\Time Sheet Magic\" & "setupfile.xml"
     End Function
     Public Function SetupFolder() As String
-        Dim strReturn As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\obsatia\Time Sheet Magic"
-        Return strReturn
+        Return Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\obsatia\Time Sheet Magic"
     End Function
     Private Function DefaultDBLocation() As String
         Return [AppPath]() & "tsdb.dat"
@@ -697,9 +695,6 @@ Public Class clsSaveLoadXMl
             For Each n As XmlNode In mDoc.FirstChild
                 ' Every child adds its settings to the one collection.
                 For Each i As XmlNode In n
-                    Dim m As String = i.InnerXml
-                    Dim z As New xmlItem
-
                     ' InnerText is stored, so every value read back is a string.
                     mCol.add(i.Name, i.InnerText)
                 Next
@@ -799,8 +794,7 @@ Public Class clsWebService
 
     Public Property LinkName() As String
         Get
-            Dim returnval As String = mLinkName
-            Return returnval
+            Return mLinkName
         End Get
         Set(ByVal value As String)
             mLinkName = value
@@ -809,8 +803,7 @@ Public Class clsWebService
 
     Public Property URL() As String
         Get
-            Dim returnval As String = mIpaddress
-            Return returnval
+            Return mIpaddress
         End Get
         Set(ByVal Value As String)
             mIpaddress = Value
@@ -819,8 +812,7 @@ Public Class clsWebService
 
     Public Property credUserName() As String
         Get
-            Dim returnval As String = mUserName
-            Return returnval
+            Return mUserName
         End Get
         Set(ByVal Value As String)
             mUserName = Value
@@ -829,8 +821,7 @@ Public Class clsWebService
 
     Public Property credpassword() As String
         Get
-            Dim returnval As String = mPassword
-            Return returnval
+            Return mPassword
         End Get
         Set(ByVal Value As String)
             mPassword = Value

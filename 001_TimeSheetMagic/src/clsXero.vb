@@ -73,7 +73,6 @@ Public Class clsXeroData
     ''' no jobs adds only that blank line.
     ''' </summary>
     Public Function importSelectedProjects(ByVal projects As Collection) As String
-        Dim items As Decimal = 0
         Dim strBuildString As String = ""
         Dim vProj As clsProject
         Dim vJobs As Collection
@@ -113,12 +112,7 @@ Public Class clsXeroData
     ''' before sTime.
     ''' </summary>
     Public Function calcHours(ByVal sTime As Date, ByVal eTime As Date) As Decimal
-        Dim temp, ttemp As Date
-        temp = CType(Format(sTime, "hh:mm:ss tt"), Date)
-        ttemp = CType(Format(eTime, "hh:mm:ss tt"), Date)
-        Dim tempInt As Decimal = DateDiff(DateInterval.Minute, sTime, eTime) / 60
-
-        Return tempInt
+        Return DateDiff(DateInterval.Minute, sTime, eTime) / 60
     End Function
     ''' <summary>
     ''' Writes one CSV row whose fields follow the buildHeader column order. The trailing separator

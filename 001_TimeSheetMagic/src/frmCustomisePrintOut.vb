@@ -33,7 +33,6 @@ Public Class frmCustomisePrintOut
             If fileToOpen <> "" Then
                 Dim path As String = My.Application.DataLink.fullLogoPath
                 Dim m_pseudoBitmap As Bitmap = New Bitmap(fileToOpen)
-                Dim ibFormat As System.Drawing.Imaging.ImageFormat = New System.Drawing.Imaging.ImageFormat(Nothing)
                 ' The chosen JPEG is always re-encoded as PNG and written over whatever file is at
                 ' fullLogoPath.
                 m_pseudoBitmap.Save(path, Imaging.ImageFormat.Png)

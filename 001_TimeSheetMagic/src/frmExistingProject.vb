@@ -348,7 +348,6 @@ Public Class frmExistingProject
     Private Sub getprojectjobs()
         Dim sproject As clsProject = SelLstItem()
         ' A project with no selection exits before a form is opened.
-        Dim client As clsClients = cmbCompanies.SelectedItem
         If sproject Is Nothing Then Exit Sub
         Dim frm As New frmProject(sproject)
         frm.MdiParent = Me.MdiParent

@@ -94,7 +94,6 @@ Public Class frmExportSales
     Private Sub fillListBOX(ByVal listbox As ListBox)
 
         Dim item As String
-        Dim proj As clsProject = Me.cmbProjects.SelectedItem
 
 
         For Each item In mData.JobItems

@@ -351,8 +351,6 @@ Public Class frmSetup
                 Dim sLogoWritePath As String = My.Application.DataLink.fullLogoPath
 
                 Dim bmp As Bitmap = New System.Drawing.Bitmap(b)
-                Dim g As Guid
-                Dim frmt As New Imaging.ImageFormat(g)
 
 
                 ' The logo is always written as PNG to fullLogoPath, whatever the source format.
