@@ -86,9 +86,9 @@ Public Class Access
 
     Public Function ItemExists(ByVal Table As String, ByVal column As String, ByVal ID As Object) As Boolean
         Try
-            Dim sens As clsSQLFormatter = My.Application.SqlFormatter
+            Dim formatter As clsSQLFormatter = My.Application.SqlFormatter
             ' Table and column go into the text as given; only ID passes through objFormat.
-            Dim sql As String = "SELECT * FROM " & Table & " WHERE " & column & " = " & sens.objFormat(ID)
+            Dim sql As String = "SELECT * FROM " & Table & " WHERE " & column & " = " & formatter.objFormat(ID)
             Dim dtItem As DataTable = fillDataTable(sql)
 
             ' Any row means True. Errors also give False, the same as not found.

@@ -101,8 +101,8 @@ Public Class clsPrintProject
                 ' Label and value strings line up line by line: the tax name sits beside GST, and
                 ' "Total ex" sits beside totalCharges.
                 .TaxNameInformation = mCalc.TaxName & vbNewLine & "Total ex " & mCalc.TaxName
-                Dim natinf As clsRegionalSettings = New clsRegionalSettings
-                .TaxValueInformation = natinf.format_Currency(mCalc.GST) & vbNewLine & natinf.format_Currency(mCalc.totalCharges)
+                Dim regional As clsRegionalSettings = New clsRegionalSettings
+                .TaxValueInformation = regional.format_Currency(mCalc.GST) & vbNewLine & regional.format_Currency(mCalc.totalCharges)
             End With
         Catch ex As Exception
             Throw New Exception(ex.Message)

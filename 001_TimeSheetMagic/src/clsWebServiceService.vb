@@ -644,17 +644,17 @@ Public Class customObjectsCollection
     ''' ignoring case. The two matches may come from different entries.
     ''' </summary>
     Public Function ItemExists(ByVal name As String, ByVal NodeName As String, ByVal value As String) As Boolean
-        Dim test1 As Boolean = False
-        Dim test2 As Boolean = False
+        Dim productFound As Boolean = False
+        Dim valueFound As Boolean = False
         For Each item As xmlItem In Me
             If LCase(item.Name) = LCase("ProductName") And LCase(item.Item) = LCase(name) Then
-                test1 = True
+                productFound = True
             End If
             If LCase(item.Name) = LCase(NodeName) And LCase(item.Item) = LCase(value) Then
-                test2 = True
+                valueFound = True
             End If
         Next
-        If test1 = True And test2 = True Then
+        If productFound = True And valueFound = True Then
             Return True
         End If
         Return False

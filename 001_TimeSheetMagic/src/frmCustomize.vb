@@ -94,9 +94,7 @@ Public Class frmCustomize
         ' Only the first selected item is returned, even when several are selected.
         If Me.lstvwJobs.SelectedItems.Count > 0 Then
             If Me.lstvwJobs.SelectedItems(0).Selected Then
-                Dim mainDRi As ListViewItem
-                mainDRi = Me.lstvwJobs.SelectedItems(0)
-                Return CType(mainDRi.Tag, clsJob)
+                Return CType(Me.lstvwJobs.SelectedItems(0).Tag, clsJob)
             End If
 
         Else
@@ -204,14 +202,13 @@ Public Class frmCustomize
 
             Dim response As MsgBoxResult = MsgBox("Are you sure you would like to save these changes?", MsgBoxStyle.OkCancel, "Save Changes")
 
-            Dim mud As New clsUpdateData
-            ' 1 is MsgBoxResult.Ok.
-            If response = 1 Then
+            Dim updateData As New clsUpdateData
+            If response = MsgBoxResult.Ok Then
                 Me.Cursor = Cursors.WaitCursor
                 For Each j As clsJob In mJobCol
                     ' Every job is saved, not only the selected ones. If one update throws, the
                     ' earlier ones stay saved, the form stays open and HasChanges is already True.
-                    mud.UpdateJob(j)
+                    updateData.UpdateJob(j)
                     HasChanges = True
                 Next
                 Me.Cursor = Cursors.Default

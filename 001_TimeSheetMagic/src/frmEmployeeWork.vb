@@ -224,7 +224,7 @@ Public Class frmEmployeeWork
         Try
             'create variables
             Dim c As clsClients
-            Dim e1 As clsEmployees = cmbEmployees.SelectedItem
+            Dim employee As clsEmployees = cmbEmployees.SelectedItem
             Dim calc As New clsCalculations(mJobCol)
             If cmbSearchByCustomer.SelectedIndex <> 0 Then
                 c = cmbCustomer.SelectedItem
@@ -236,7 +236,7 @@ Public Class frmEmployeeWork
 
             ' When no employee item is selected, this exits and leaves the previous rows and
             ' totals on screen.
-            If e1 Is Nothing Then Exit Sub
+            If employee Is Nothing Then Exit Sub
             Dim startTime As Date = dtpSTime.Value
             Dim finishtime As Date = dtpFTime.Value
             Dim gross As Decimal
@@ -247,7 +247,7 @@ Public Class frmEmployeeWork
             If p Is Nothing Then projectid = "" Else projectid = p.AccountId
             If c Is Nothing Then clientid = "" Else clientid = c.ClientID
             lstvwJobs.Items.Clear()
-            mJobCol = mData.GetEmployeeJobs(e1.EmployeeId, startTime, finishtime, clientid, projectid)
+            mJobCol = mData.GetEmployeeJobs(employee.EmployeeId, startTime, finishtime, clientid, projectid)
             ' The rounded Total and numberofhours are written back into the job objects, so the
             ' report opened later shows the same rounded values.
             For Each j As clsJob In mJobCol

@@ -595,8 +595,8 @@ Public Class frmExistingProject
                     Exit Sub
                 End If
                 If allprojects Is Nothing Then Exit Sub
-                Dim clsP As New clsSimplePrinting
-                clsP.printSelectedProjects(allprojects, mStatusCol)
+                Dim printing As New clsSimplePrinting
+                printing.printSelectedProjects(allprojects, mStatusCol)
             End With
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "Error has occured")

@@ -279,8 +279,8 @@ Public Class frmSetup
                 My.Application.DataLink.RefreshDatabase(s)
                 If mdb.Datalayer.testDbConnection Then
                     MsgBox("Database Connection Success", MsgBoxStyle.Information, "Success")
-                    Dim l As MsgBoxResult = MsgBox("Would you like to use this connection?", MsgBoxStyle.YesNo, "Use Connection")
-                    If l = MsgBoxResult.Yes Then
+                    Dim answer As MsgBoxResult = MsgBox("Would you like to use this connection?", MsgBoxStyle.YesNo, "Use Connection")
+                    If answer = MsgBoxResult.Yes Then
                         mdb.SaveME()
                     Else
                         My.Application.DataLink.RefreshDatabase(oldLocation)
