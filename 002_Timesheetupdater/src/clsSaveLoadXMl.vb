@@ -29,9 +29,6 @@ Public Class clsSaveLoadXMl
                 ' Every element under the first node adds its names and values to the one
                 ' collection.
                 For Each n As Xml.XmlNode In el
-                    Dim s As String = n.InnerXml
-                    Dim s1 As New xmlItem
-
                     mCol.add(n.Name, n.InnerText)
                 Next
             Next
